@@ -3,14 +3,14 @@ Imports Renvonix_Points
 ' One test a job of Hauptform, run against the CAD stand-in, then the rules the jobs rest on.
 <Collection("Hauptform")>
 Public Class JobTests
-    Private Const Sessions As String = "Part1;mm" & vbLf & "Bracket;cm" & vbLf
+    Private Const Sessions As String = "Part1;mm" & vbLf & "Bracket;cm" & vbLf & "Site;m" & vbLf
     Private Const FourPoints As String = "1;2;3" & vbLf & "4;6;8" & vbLf & "10;3;5" & vbLf & "12;9;2" & vbLf
 
     <Fact>
     Public Sub SessionBoxListsTheOpenSessions()
         Dim driver As New FormDriver(Sessions)
         driver.Raise("ComboBox1_MouseEnter")
-        Assert.Equal({"Part1", "Bracket"}, driver.Form.ComboBox1.Items.Cast(Of String)())
+        Assert.Equal({"Part1", "Bracket", "Site"}, driver.Form.ComboBox1.Items.Cast(Of String)())
     End Sub
 
     <Fact>
@@ -66,6 +66,9 @@ Public Class JobTests
         driver.Send(driver.Form.RadioButton3)
         Assert.Equal(4, driver.Sent.Length)
         Assert.Equal("point session=""Bracket"" plane=""YZ Plane"" sketch=""Sketch YZ Plane"" point=(0.1 0.2)", driver.Sent(0))
+        driver.Choose("Site", "YZ Plane")
+        driver.Send(driver.Form.RadioButton3)
+        Assert.EndsWith("point=(0.001 0.002)", driver.Sent(4))
     End Sub
 
     <Fact>

@@ -56,7 +56,7 @@ Public Class Hauptform
             ' Welche Maßeinheit ist in der aktuellen Session aktiv?
             If minUnits = 200 Then multipl = 1    'mm
             If minUnits = 201 Then multipl = 10    'cm
-            If minUnits = 202 Then multipl = 100    'm
+            If minUnits = 202 Then multipl = 1000    'm
 
             ' Planes auflisten, in denen die Punkte bzw. Splines gesetzt werden sollen.
             objPlanes = objSession.DesignPlanes
@@ -340,14 +340,14 @@ ImportEnde:
 
             ' Konvertiere skalierung mm -> angezeigte Einheit.
             Dim minUnits As Integer
-            ' Only codes 200, 201 and 202 set multipl (1, 10, 100); for any other code it stays 0.
+            ' Only codes 200, 201 and 202 set multipl (1, 10, 1000); for any other code it stays 0.
             ' Every coordinate is divided by it: 250 from the file is sent as 25 in a cm session.
             minUnits = objSession2.ActiveConfiguration.DesignSession.DesignProperties.ModelUnits
 
             ' Welche Maßeinheit ist in der aktuellen Session aktiv?
             If minUnits = 200 Then multipl = 1    'mm
             If minUnits = 201 Then multipl = 10    'cm
-            If minUnits = 202 Then multipl = 100    'm
+            If minUnits = 202 Then multipl = 1000    'm
 
             ' Hole die designPoint Collection der Session.
             zentr_param = objSession2.DesignPoints
