@@ -2,8 +2,9 @@
  * Stand-in for the Renvonix Design CAD application, which these machines lack. It is not the CAD
  * system: it serves the ValreVo automation interfaces that Renvonix Points calls, so the program
  * can run. Its open sessions come from the text file that the environment variable
- * RENVONIX_SESSIONS names, one session a line as "name;unit" with unit mm, cm or m; each session
- * has the three standard planes. With no such file set the application counts as not running.
+ * RENVONIX_SESSIONS names, one session a line as "name;unit" with unit mm, cm, m or unitless;
+ * each session has the three standard planes. With no such file set the application counts as not
+ * running.
  * Every point, line, B-spline and polyline it receives is printed to standard output as one line.
  * Members that the program does not call throw NotSupportedException.
  */
@@ -103,6 +104,7 @@ namespace RenvonixDesign.StandIn
                 case "mm": units = ADUnits.AD_MILLIMETER; break;
                 case "cm": units = ADUnits.AD_CENTIMETER; break;
                 case "m": units = ADUnits.AD_METER; break;
+                case "unitless": units = ADUnits.AD_UNITLESS; break;
                 default: throw new FormatException("Unknown unit in sessions file: " + line);
             }
             planes = new PlaneCollection(new[] { "XY Plane", "YZ Plane", "ZX Plane" });

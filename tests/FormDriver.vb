@@ -7,6 +7,7 @@ Imports RenvonixDesign.StandIn
 Public Class FormDriver
     Public ReadOnly Form As New Hauptform()
     Private ReadOnly output As New IO.StringWriter()
+    Public Shown As String
 
     Public Sub New(sessions As String)
         If sessions Is Nothing Then
@@ -51,9 +52,25 @@ Public Class FormDriver
         Raise("cmdExcel_Click")
     End Sub
 
+    ' Presses "<=": a message box that it shows is closed, its title kept in Shown.
     Public Sub Send(mode As RadioButton, Optional threeD As Boolean = False)
         If threeD Then Form.RadioButton2.Checked = True
         mode.Checked = True
+        Dim timer As New Timer With {.Interval = 300}
+        AddHandler timer.Tick, Sub()
+                                   timer.Stop()
+                                   Dim box As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                   Shown = box.Text
+                                   box.Close()
+                               End Sub
+        timer.Start()
         Raise("Button1_Click")
+        timer.Stop()
+    End Sub
+
+    Public Sub Repaint()
+        Using canvas As New Drawing.Bitmap(1, 1), graphics As Drawing.Graphics = Drawing.Graphics.FromImage(canvas)
+            GetType(Form).GetMethod("OnPaint", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Form, {New PaintEventArgs(graphics, Drawing.Rectangle.Empty)})
+        End Using
     End Sub
 End Class

@@ -3,21 +3,24 @@ Imports Renvonix_Points
 ' One test a job of Hauptform, run against the CAD stand-in, then the rules the jobs rest on.
 <Collection("Hauptform")>
 Public Class JobTests
-    Private Const Sessions As String = "Part1;mm" & vbLf & "Bracket;cm" & vbLf & "Site;m" & vbLf
+    Private Const Sessions As String = "Part1;mm" & vbLf & "Bracket;cm" & vbLf & "Site;m" & vbLf & "Sketchpad;unitless" & vbLf
     Private Const FourPoints As String = "1;2;3" & vbLf & "4;6;8" & vbLf & "10;3;5" & vbLf & "12;9;2" & vbLf
 
     <Fact>
     Public Sub SessionBoxListsTheOpenSessions()
         Dim driver As New FormDriver(Sessions)
         driver.Raise("ComboBox1_MouseEnter")
-        Assert.Equal({"Part1", "Bracket", "Site"}, driver.Form.ComboBox1.Items.Cast(Of String)())
+        Assert.Equal({"Part1", "Bracket", "Site", "Sketchpad"}, driver.Form.ComboBox1.Items.Cast(Of String)())
     End Sub
 
     <Fact>
     Public Sub ChoosingASessionListsItsPlanes()
         Dim driver As New FormDriver(Sessions)
-        driver.Choose("Bracket")
+        driver.Choose("Bracket", "YZ Plane")
         Assert.Equal({"XY Plane", "YZ Plane", "ZX Plane"}, driver.Form.ListBox1.Items.Cast(Of String)())
+        driver.Repaint()
+        Assert.Equal("Bracket", driver.Form.ComboBox1.SelectedItem)
+        Assert.Equal("YZ Plane", driver.Form.ListBox1.SelectedItem)
     End Sub
 
     <Fact>
@@ -69,6 +72,10 @@ Public Class JobTests
         driver.Choose("Site", "YZ Plane")
         driver.Send(driver.Form.RadioButton3)
         Assert.EndsWith("point=(0.001 0.002)", driver.Sent(4))
+        driver.Choose("Sketchpad", "YZ Plane")
+        driver.Send(driver.Form.RadioButton3)
+        Assert.Equal("Unsupported unit", driver.Shown)
+        Assert.Equal(8, driver.Sent.Length)
     End Sub
 
     <Fact>

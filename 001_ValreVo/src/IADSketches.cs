@@ -78,6 +78,6 @@ namespace ValreVo
         /// </summary>
         [Description("Adds a new sketch to the design. A planar face or design plane can define a sketch plane; if face, optionally input the Occurrence to which planar face belongs"),
         DispId(4)]
-        IADSketch AddSketch([In]IADOccurrence pOccurrence, [In, MarshalAs(UnmanagedType.IDispatch)]object pSketchPlane, [In, DefaultParameterValue("")]String name);
+        IADSketch AddSketch([In]IADOccurrence pOccurrence, [In, MarshalAs(UnmanagedType.IDispatch)]object pSketchPlane, [In, Optional, DefaultParameterValue("")]String name);
     }
 }

@@ -61,14 +61,14 @@ namespace ValreVo
         /// </summary>
         [DispId(4)]
         [Description("Creates a design axis given two points/vertices")]
-        IADDesignAxis CreateBy2Points([In] IADOccurrence pOccurrence1, [In, MarshalAs(UnmanagedType.IDispatch)] object pPoint1, [In] IADOccurrence pOccurrence2, [In, MarshalAs(UnmanagedType.IDispatch)] object pPoint2, [In, DefaultParameterValue("")] string name);
+        IADDesignAxis CreateBy2Points([In] IADOccurrence pOccurrence1, [In, MarshalAs(UnmanagedType.IDispatch)] object pPoint1, [In] IADOccurrence pOccurrence2, [In, MarshalAs(UnmanagedType.IDispatch)] object pPoint2, [In, Optional, DefaultParameterValue("")] string name);
         /// <summary>
         /// Takes a typed IADFace rather than an IDispatch object, so only a face fits here; the
         /// occurrence locates that face within the design.
         /// </summary>
         [DispId(5)]
         [Description("Creates a design axis touching a cylindrical face")]
-        IADDesignAxis CreateFromCylindricalFace([In] IADOccurrence pOccurrence, [In] IADFace pFace, [In, DefaultParameterValue("")] string name);
+        IADDesignAxis CreateFromCylindricalFace([In] IADOccurrence pOccurrence, [In] IADFace pFace, [In, Optional, DefaultParameterValue("")] string name);
         /// <summary>
         /// Uses the same occurrence-and-object pairing as CreateBy2Points, but the inputs are
         /// planes or planar faces that must intersect, and the axis runs along their line of
@@ -76,7 +76,7 @@ namespace ValreVo
         /// </summary>
         [DispId(6)]
         [Description("Creates a design axis from two intersecting design planes/faces")]
-        IADDesignAxis CreateBy2Planes([In] IADOccurrence pOccurrence1, [In, MarshalAs(UnmanagedType.IDispatch)] object pPlane1, [In] IADOccurrence pOccurrence2, [In, MarshalAs(UnmanagedType.IDispatch)] object pPlane2, [In, DefaultParameterValue("")] string name);
+        IADDesignAxis CreateBy2Planes([In] IADOccurrence pOccurrence1, [In, MarshalAs(UnmanagedType.IDispatch)] object pPlane1, [In] IADOccurrence pOccurrence2, [In, MarshalAs(UnmanagedType.IDispatch)] object pPlane2, [In, Optional, DefaultParameterValue("")] string name);
     }
 
     /// <summary>
@@ -213,21 +213,21 @@ namespace ValreVo
         /// </summary>
         [DispId(4)]
         [Description("Create design plane by three points/vertices.")]
-        IADDesignPlane CreateBy3Points([In] IADOccurrence pOccurrence1, [In, MarshalAs(UnmanagedType.IDispatch)] object pPnt1, [In] IADOccurrence pOccurrence2, [In, MarshalAs(UnmanagedType.IDispatch)] object pPnt2, [In] IADOccurrence pOccurrence3, [In, MarshalAs(UnmanagedType.IDispatch)] object pPnt3, [In, DefaultParameterValue("")] string name);
+        IADDesignPlane CreateBy3Points([In] IADOccurrence pOccurrence1, [In, MarshalAs(UnmanagedType.IDispatch)] object pPnt1, [In] IADOccurrence pOccurrence2, [In, MarshalAs(UnmanagedType.IDispatch)] object pPnt2, [In] IADOccurrence pOccurrence3, [In, MarshalAs(UnmanagedType.IDispatch)] object pPnt3, [In, Optional, DefaultParameterValue("")] string name);
         /// <summary>
         /// The offset is a VARIANT rather than a double, so the caller picks its type. Offsets of 5
         /// and -5 place planes the same distance from the source plane but on opposite sides of it.
         /// </summary>
         [DispId(5)]
         [Description("Create design plane by offsetting existing plane or planar face; offset can be negative.")]
-        IADDesignPlane CreateAtOffsetToPlane([In] IADOccurrence pOcc, [In, MarshalAs(UnmanagedType.IDispatch)] object pPlaneObject, [In] object Offset, [In, DefaultParameterValue("")] string name);
+        IADDesignPlane CreateAtOffsetToPlane([In] IADOccurrence pOcc, [In, MarshalAs(UnmanagedType.IDispatch)] object pPlaneObject, [In] object Offset, [In, Optional, DefaultParameterValue("")] string name);
         /// <summary>
         /// Needs two occurrence-and-object pairs: the plane or face the angle is measured from, and
         /// the axis or edge the new plane passes through. Angle is a VARIANT, like Offset above.
         /// </summary>
         [DispId(6)]
         [Description("Create design plane at an angle to existing plane/face and passing through an axis/edge.")]
-        IADDesignPlane CreateAtAngleToPlane([In] IADOccurrence pPlaneOcc, [In, MarshalAs(UnmanagedType.IDispatch)] object pPlane, [In] IADOccurrence pAxisOcc, [In, MarshalAs(UnmanagedType.IDispatch)] object pAxis, [In] object Angle, [In, DefaultParameterValue("")] string name);
+        IADDesignPlane CreateAtAngleToPlane([In] IADOccurrence pPlaneOcc, [In, MarshalAs(UnmanagedType.IDispatch)] object pPlane, [In] IADOccurrence pAxisOcc, [In, MarshalAs(UnmanagedType.IDispatch)] object pAxis, [In] object Angle, [In, Optional, DefaultParameterValue("")] string name);
     }
 
     /// <summary>
@@ -301,14 +301,14 @@ namespace ValreVo
         /// </summary>
         [DispId(4)]
         [Description("Creates a design point given X, Y and Z coordinates")]
-        IADDesignPoint CreatePoint([In] double XCoord, [In] double YCoord, [In] double ZCoord, [In, DefaultParameterValue("")] string name);
+        IADDesignPoint CreatePoint([In] double XCoord, [In] double YCoord, [In] double ZCoord, [In, Optional, DefaultParameterValue("")] string name);
         /// <summary>
         /// Takes a typed IADEdge, so only an edge fits here, and the point lands at that edge's
         /// center; the rim of a round hole, for instance, yields the hole's center.
         /// </summary>
         [DispId(5)]
         [Description("Creates a design point at the center of a circular edge")]
-        IADDesignPoint CreatePointFromCircularEdge([In] IADOccurrence pOccurrence, [In] IADEdge pEdge, [In, DefaultParameterValue("")] string name);
+        IADDesignPoint CreatePointFromCircularEdge([In] IADOccurrence pOccurrence, [In] IADEdge pEdge, [In, Optional, DefaultParameterValue("")] string name);
     }
 
     /// <summary>
@@ -603,7 +603,7 @@ namespace ValreVo
         /// </summary>
         [DispId(4)]
         [Description("Insert Surface(s) from the given file")]
-        IObjectCollector InsertFromFile([In] string fileName, [In] ADFaceProcessingType faceProcessingType, [In] bool healOption, [In] bool makeTolerantOption, [In, DefaultParameterValue(ADUnits.AD_UNITLESS)] ADUnits overridingUnit);
+        IObjectCollector InsertFromFile([In] string fileName, [In] ADFaceProcessingType faceProcessingType, [In] bool healOption, [In] bool makeTolerantOption, [In, Optional, DefaultParameterValue(ADUnits.AD_UNITLESS)] ADUnits overridingUnit);
     }
 
     /// <summary>

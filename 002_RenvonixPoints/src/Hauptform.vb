@@ -73,8 +73,9 @@ Public Class Hauptform
     Private Sub Hauptform_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Dim i As Integer
         Try
-            ' Runs on every repaint, so the session list follows sessions opened or closed in the
-            ' meantime.
+            ' Runs on every repaint until a session is chosen, so the session list follows sessions
+            ' opened or closed in the meantime; a chosen session stays chosen.
+            If ComboBox1.SelectedIndex <> -1 Then Return
             objHook = GetObject(, "ValreVo.AutomationHook")
             objRoot = objHook.Root
             ' Hole die Sessions.
@@ -105,6 +106,7 @@ Public Class Hauptform
         Dim newPoint As EPT
         newPoint = Nothing
         Dim countEmptyCells, n As Integer
+        Dim data As System.IO.StreamReader = Nothing
         countEmptyCells = 0
         n = 1
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
@@ -120,7 +122,6 @@ Public Class Hauptform
             fDialog.RestoreDirectory = True
             If fDialog.ShowDialog() = DialogResult.OK Then
 
-                Dim data As System.IO.StreamReader
                 ' True makes the reader detect the encoding from a byte order mark.
                 data = New System.IO.StreamReader(fDialog.FileName, True)
                 Dim zeile As String = ""
@@ -275,6 +276,7 @@ ImportEnde:
             End If
 
         Catch ex As Exception
+            If data IsNot Nothing Then data.Close()
             txtBox1.Text = txtBox1.Text & vbNewLine & "Error importing Data" & vbNewLine & vbNewLine & "Please check if format (1;2;3) is ok!"
             Button1.Enabled = False
         End Try
@@ -340,14 +342,18 @@ ImportEnde:
 
             ' Konvertiere skalierung mm -> angezeigte Einheit.
             Dim minUnits As Integer
-            ' Only codes 200, 201 and 202 set multipl (1, 10, 1000); for any other code it stays 0.
-            ' Every coordinate is divided by it: 250 from the file is sent as 25 in a cm session.
+            ' Only codes 200, 201 and 202 set multipl (1, 10, 1000); for any other code nothing is
+            ' sent. Every coordinate is divided by it: 250 from the file is sent as 25 in a cm session.
             minUnits = objSession2.ActiveConfiguration.DesignSession.DesignProperties.ModelUnits
 
             ' Welche Maßeinheit ist in der aktuellen Session aktiv?
             If minUnits = 200 Then multipl = 1    'mm
             If minUnits = 201 Then multipl = 10    'cm
             If minUnits = 202 Then multipl = 1000    'm
+            If multipl = 0 Then
+                MsgBox("The model unit of this session is not supported. Please use mm, cm or m!", MsgBoxStyle.Information, "Unsupported unit")
+                Return
+            End If
 
             ' Hole die designPoint Collection der Session.
             zentr_param = objSession2.DesignPoints
