@@ -41,30 +41,31 @@ Public Class FormDriver
     Public Sub Import(lines As String)
         Dim file As String = IO.Path.GetTempFileName()
         IO.File.WriteAllText(file, lines)
-        Dim timer As New Timer With {.Interval = 300}
-        AddHandler timer.Tick, Sub()
-                                   timer.Stop()
-                                   Dim dialog As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                                   dialog.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = file
-                                   dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-                               End Sub
-        timer.Start()
-        Raise("cmdExcel_Click")
+        RaiseAnswering("cmdExcel_Click", Sub(dialog)
+                                             dialog.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = file
+                                             dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                                         End Sub)
     End Sub
 
     ' Presses "<=": a message box that it shows is closed, its title kept in Shown.
     Public Sub Send(mode As RadioButton, Optional threeD As Boolean = False)
         If threeD Then Form.RadioButton2.Checked = True
         mode.Checked = True
+        RaiseAnswering("Button1_Click", Sub(box)
+                                            Shown = box.Text
+                                            box.Close()
+                                        End Sub)
+    End Sub
+
+    ' Raises the handler; a dialog that it opens is handed to answer.
+    Private Sub RaiseAnswering(handler As String, answer As Action(Of Form))
         Dim timer As New Timer With {.Interval = 300}
         AddHandler timer.Tick, Sub()
                                    timer.Stop()
-                                   Dim box As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                                   Shown = box.Text
-                                   box.Close()
+                                   answer(Application.OpenForms(Application.OpenForms.Count - 1))
                                End Sub
         timer.Start()
-        Raise("Button1_Click")
+        Raise(handler)
         timer.Stop()
     End Sub
 
