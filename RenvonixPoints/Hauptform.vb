@@ -38,7 +38,7 @@ Public Class Hauptform
     ' Wenn Auswahl erfolgt soll entsprechend aktualisiert werden.
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         Dim objSession As IADDesignSession
-        Dim i, minUnits, multipl As Integer
+        Dim i, modelUnits, multipl As Integer
         Dim objPlanes As IADDesignPlanes
 
         Try
@@ -52,11 +52,11 @@ Public Class Hauptform
             objSession = sessions.Item(ComboBox1.SelectedItem.ToString)
 
             ' Konvertiere skalierung mm -> angezeigte Einheit.
-            minUnits = objSession.ActiveConfiguration.DesignSession.DesignProperties.ModelUnits
+            modelUnits = objSession.ActiveConfiguration.DesignSession.DesignProperties.ModelUnits
             ' Welche Maßeinheit ist in der aktuellen Session aktiv?
-            If minUnits = 200 Then multipl = 1    'mm
-            If minUnits = 201 Then multipl = 10    'cm
-            If minUnits = 202 Then multipl = 1000    'm
+            If modelUnits = ADUnits.AD_MILLIMETER Then multipl = 1    'mm
+            If modelUnits = ADUnits.AD_CENTIMETER Then multipl = 10    'cm
+            If modelUnits = ADUnits.AD_METER Then multipl = 1000    'm
 
             ' Planes auflisten, in denen die Punkte bzw. Splines gesetzt werden sollen.
             objPlanes = objSession.DesignPlanes
@@ -288,10 +288,10 @@ ImportEnde:
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim multipl As Integer
-        Dim zentr_param As IADDesignPoints
+        Dim objDesignPoints As IADDesignPoints
         Dim objPlanes As IADDesignPlanes
-        Dim objSession As IADPartSession
-        Dim objSession2 As IADDesignSession
+        Dim objPartSession As IADPartSession
+        Dim objDesignSession As IADDesignSession
         Dim objSketches As IADSketches
         Dim objSketch As IADSketch
         Dim objFigures As IADSketchFigures
@@ -335,31 +335,31 @@ ImportEnde:
 
             sessions = objRoot.Sessions
             ' Hier die designsession zuweisen von der aus exportiert werden soll.
-            objSession2 = sessions.Item(ComboBox1.Text)
+            objDesignSession = sessions.Item(ComboBox1.Text)
             ' The same session is held twice: the part-session type supplies Sketches and
             ' Sketches3D, the design-session type supplies units, design points and planes.
-            objSession = sessions.Item(ComboBox1.Text)
+            objPartSession = sessions.Item(ComboBox1.Text)
 
             ' Konvertiere skalierung mm -> angezeigte Einheit.
-            Dim minUnits As Integer
+            Dim modelUnits As Integer
             ' Only codes 200, 201 and 202 set multipl (1, 10, 1000); for any other code nothing is
             ' sent. Every coordinate is divided by it: 250 from the file is sent as 25 in a cm session.
-            minUnits = objSession2.ActiveConfiguration.DesignSession.DesignProperties.ModelUnits
+            modelUnits = objDesignSession.ActiveConfiguration.DesignSession.DesignProperties.ModelUnits
 
             ' Welche Maßeinheit ist in der aktuellen Session aktiv?
-            If minUnits = 200 Then multipl = 1    'mm
-            If minUnits = 201 Then multipl = 10    'cm
-            If minUnits = 202 Then multipl = 1000    'm
+            If modelUnits = ADUnits.AD_MILLIMETER Then multipl = 1    'mm
+            If modelUnits = ADUnits.AD_CENTIMETER Then multipl = 10    'cm
+            If modelUnits = ADUnits.AD_METER Then multipl = 1000    'm
             If multipl = 0 Then
                 MsgBox("The model unit of this session is not supported. Please use mm, cm or m!", MsgBoxStyle.Information, "Unsupported unit")
                 Return
             End If
 
             ' Hole die designPoint Collection der Session.
-            zentr_param = objSession2.DesignPoints
+            objDesignPoints = objDesignSession.DesignPoints
 
-            ' Holle die Planes der objSession
-            objPlanes = objSession2.DesignPlanes
+            ' Holle die Planes der objDesignSession
+            objPlanes = objDesignSession.DesignPlanes
 
             Dim point, lastpoint As EPT
             point = Nothing
@@ -386,7 +386,6 @@ ImportEnde:
                 ' oder als Polyline einsetzen.
                 For i = 1 To epoints.Count
                     point = epoints(i)
-                    point = epoints(i)
                     pointArray3D(j) = point.PTX / multipl
                     pointArray3D(j + 1) = point.PTY / multipl
                     pointArray3D(j + 2) = point.PTZ / multipl
@@ -396,7 +395,7 @@ ImportEnde:
                     If RadioButton3.Checked Or RadioButton6.Checked Then
                         ' Design points are created only for Points and Spline + PTS, named PT1,
                         ' PT2, ... in import order.
-                        zentr_param.CreatePoint(point.PTX / multipl, point.PTY / multipl, point.PTZ / multipl, "PT" & i)
+                        objDesignPoints.CreatePoint(point.PTX / multipl, point.PTY / multipl, point.PTZ / multipl, "PT" & i)
                     End If
 
                     ' Percentage of points done: with 50 points, i = 25 gives 25 / 0.5 = 50; the
@@ -416,7 +415,7 @@ ImportEnde:
                 End If
 
                 If RadioButton5.Checked Or RadioButton6.Checked Then
-                    objSketch3Ds = objSession.Sketches3D
+                    objSketch3Ds = objPartSession.Sketches3D
                     objSketch3D = objSketch3Ds.Add3DSketch("3D Sketch")
                     objFigures3D = objSketch3D.Figures
                     objSketch3D.BeginChange()
@@ -425,7 +424,7 @@ ImportEnde:
                 End If
 
                 If RadioButton4.Checked = True Then
-                    objSketch3Ds = objSession.Sketches3D
+                    objSketch3Ds = objPartSession.Sketches3D
                     objSketch3D = objSketch3Ds.Add3DSketch("3D Sketch")
                     objFigures3D = objSketch3D.Figures
                     objSketch3D.BeginChange()
@@ -446,7 +445,7 @@ ImportEnde:
             plane = objPlanes.Item(ListBox1.SelectedItem)
 
             ' Jetzt benötige wir eine objSketch als Handle für die Sketchcollection
-            objSketches = objSession.Sketches
+            objSketches = objPartSession.Sketches
             ' The sketch is named after the plane; only PTX and PTY reach it, PTZ is dropped in
             ' 2D.
             objSketch = objSketches.AddSketch(Nothing, plane, "Sketch " & ListBox1.SelectedItem)
@@ -648,37 +647,36 @@ ImportEnde:
 
                 ' Öffnen-/Schließen-Verfahren:
 
-                Dim PkOK, ws As Integer
-                Dim genauigkeit As Boolean
-                PkOK = 0
-                ws = 0
-                genauigkeit = False
+                Dim pkIndex, closedSlots As Integer
+                Dim openCurve As Boolean
+                pkIndex = 0
+                closedSlots = 0
+                openCurve = False
 
-                ' Closure is judged on x and y only, after the optional appended point;
-                ' genauigkeit = True means an open curve.
+                ' Closure is judged on x and y only, after the optional appended point.
                 If px2(0) = px2(m) And py2(0) = py2(m) Then
-                    genauigkeit = False
-                    ws = 4
-                    PkOK = 2
+                    openCurve = False
+                    closedSlots = 4
+                    pkIndex = 2
                 Else
-                    genauigkeit = True
+                    openCurve = True
                 End If
 
                 ' Pk holds flat x,y pairs. Open: 4m entries, e.g. 4 points give m = 3 and 12
                 ' entries. Closed: 4 extra entries and the loop starts at index 2, e.g. 5 points
                 ' with the repeat give m = 4 and 20 entries, filled from 2 to 17.
-                Dim Pk(4 * m - 1 + ws) As Double
+                Dim Pk(4 * m - 1 + closedSlots) As Double
 
                 ' Polygonpunkte der iterativen Mittelungskurve werden für die Ausgabe eingelesen
                 For j = 0 To m - 1
-                    Pk(PkOK) = x(j) / multipl
-                    Pk(PkOK + 1) = y(j) / multipl
-                    Pk(PkOK + 2) = x2(j) / multipl
-                    Pk(PkOK + 3) = y2(j) / multipl
-                    PkOK = PkOK + 4
+                    Pk(pkIndex) = x(j) / multipl
+                    Pk(pkIndex + 1) = y(j) / multipl
+                    Pk(pkIndex + 2) = x2(j) / multipl
+                    Pk(pkIndex + 3) = y2(j) / multipl
+                    pkIndex = pkIndex + 4
                 Next j
 
-                If genauigkeit = True Then
+                If openCurve = True Then
                     ' Erster Punkt.
                     point = epoints(1)
                     ' The first and last pair are overwritten with the actual end points, so the
@@ -687,7 +685,7 @@ ImportEnde:
                     Pk(1) = point.PTY / multipl
                     ' Letzter Punkt.
                     point = epoints(epoints.Count)
-                    ' With ws = 0 this is the same slot as UBound(Pk) - 1.
+                    ' With closedSlots = 0 this is the same slot as UBound(Pk) - 1.
                     Pk(4 * m - 2) = point.PTX / multipl
                     Pk(4 * m - 1) = point.PTY / multipl
 
