@@ -1,8 +1,8 @@
 Imports Renvonix_Points
 
-' One test a job of Hauptform, run against the CAD stand-in, then the rules the jobs rest on.
+' Hauptform's tasks, each run against the CAD stand-in, then the import and transfer rules they rest on.
 <Collection("Hauptform")>
-Public Class JobTests
+Public Class HauptformTests
     Private Const Sessions As String = "Part1;mm" & vbLf & "Bracket;cm" & vbLf & "Site;m" & vbLf & "Sketchpad;unitless" & vbLf
     Private Const FourPoints As String = "1;2;3" & vbLf & "4;6;8" & vbLf & "10;3;5" & vbLf & "12;9;2" & vbLf
 
